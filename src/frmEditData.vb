@@ -25,7 +25,7 @@ Public Class frmEditData
 	End Sub
 
 	Private Sub ClearAll()
-
+		dgArray.DataSource = Nothing
 	End Sub
 
 	Private Sub btnExcel_Click(sender As Object, e As EventArgs) Handles btnExcel.Click

@@ -27,11 +27,15 @@ Public Class frmImportCPT
         On Error GoTo OpenFailed
         pFileProperty = FileProperties
         dlgOpen.Filter = "(*.*)|*.*"
-        strStatus = ValidateFile(pFileProperty.FullFileName)
+        strStatus = ValidateFile(pFileProperty.FileName)
 
         If strStatus = "" Then
             ' Reset on every call, so a previous import's confirmation is never carried over.
             blnConfirmed = False
+            txtFile.Text = pFileProperty.FileName
+            If pFileProperty.Delimeter > 0 Then cmbDelimeter.Text = pFileProperty.Delimeter.ToString()
+            txtHeaderLines.Text = CStr(pFileProperty.HeaderLines)
+            UpdateFileProperites(Nothing, Nothing)
             If Not SilentMode Then
                 If Me.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             Else
@@ -50,22 +54,44 @@ OpenFailed:
 
     End Sub
 
+    ''' <summary>
+    ''' Shows the file's lines after the header lines in dgDataPreview, split by the delimiter.
+    ''' </summary>
     Private Sub ShowFile(strFilename As String)
+        Dim tblPreview As New DataTable
+        For Each strLine As String In File.ReadAllLines(strFilename).Skip(pFileProperty.HeaderLines)
+            Dim strFields() As String = pFileProperty.SplitLine(strLine)
+            While tblPreview.Columns.Count < strFields.Length
+                tblPreview.Columns.Add("Column " & tblPreview.Columns.Count + 1)
+            End While
+            tblPreview.Rows.Add(strFields)
+        Next
+        dgDataPreview.DataSource = tblPreview
     End Sub
 
-    Private Function ValidateFile(strFile As String) As Boolean
-        Return True
+    ''' <summary>
+    ''' Returns "" when the file can be read, else the message to show.
+    ''' </summary>
+    Private Function ValidateFile(strFile As String) As String
+        If Not File.Exists(strFile) Then Return "The file " & strFile & " does not exist."
+        Return ""
     End Function
 
 
     'This sets the file properties
     Private Sub UpdateFileProperites(sender As Object, e As EventArgs) Handles cmbDelimeter.SelectionChangeCommitted, txtHeaderLines.TextChanged, txtHeaderLines.LostFocus
+        If txtFile.Text = "" Then Exit Sub
+        pFileProperty.Delimeter = [Enum].Parse(GetType(enDelimeter), If(cmbDelimeter.SelectedItem, cmbDelimeter.Text))
+        pFileProperty.HeaderLines = Val(txtHeaderLines.Text)
+        ShowFile(txtFile.Text)
     End Sub
 
     Private Sub UpdateStatusMessage()
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        blnConfirmed = True
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub ResetProperties(sender As Object, e As EventArgs) Handles _
@@ -81,7 +107,20 @@ OpenFailed:
 #End Region
 
 
+    ''' <summary>
+    ''' Writes the dialog's choices into pFileProperty. Unless set, the columns follow the file's order
+    ''' z, qc, fs, u2, then vs where the file has a fifth column.
+    ''' </summary>
     Public Sub RefreshData()
+        UpdateFileProperites(Nothing, Nothing)
+        If _Z_col = 0 Then
+            _Z_col = 1 : _qc_col = 2 : _fs_col = 3 : _u2_col = 4
+            If CType(dgDataPreview.DataSource, DataTable).Columns.Count > 4 Then _vs_col = 5
+        End If
+        With pFileProperty
+            .FileName = txtFile.Text
+            .Z_col = _Z_col : .qc_col = _qc_col : .fs_col = _fs_col : .u2_col = _u2_col : .vs_col = _vs_col
+        End With
     End Sub
 
     Private Sub CreateHeader()
@@ -109,8 +148,8 @@ OpenFailed:
         Return Strings.Join(strArr, vbLf)
     End Function
 
-    Private Sub btnCancel_Click(sender As Object, e As EventArgs)
-
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
     End Sub
 
     Private Sub btnUnits_Click(sender As Object, e As EventArgs)

@@ -189,6 +189,11 @@ Public Class frmOverlay
 
         If objSoundData Is Nothing Then Exit Sub
 
+        ' Each sounding's zero-based number, ticked, as DrawChart reads them.
+        For k As Integer = 0 To objSoundData.Count - 1
+            lstTestHoles.Items.Add(k, True)
+        Next
+
         For Each objSD In objSoundData
 
 

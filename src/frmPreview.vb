@@ -20,18 +20,20 @@ Public Class frmPreview
     Private Sub prnDoc_PrintPage(ByVal sender As Object, _
         ByVal ev As System.Drawing.Printing.PrintPageEventArgs) _
         Handles PrintDoc.PrintPage
-
+        printFreeForm(ev)
     End Sub
 
     Private Sub frmPreview_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
-    Private Sub prev1_BeginPrint(sender As Object, e As CancelEventArgs)
+    Private Sub prev1_BeginPrint(sender As Object, e As CancelEventArgs) Handles PrintDoc.BeginPrint
+        mintPage = 0
     End Sub
 
     ''' <summary>
     ''' Lays out one page: the title at the top left of the printable area, an optional assumption
-    ''' block, then the graphs in rows of intGraphsInPage side by side inside a framed area.
+    ''' block, then the next row of intGraphsInPage graphs side by side inside a framed area.
+    ''' mintPage counts the pages printed, and HasMorePages tells the document that rows remain.
     ''' </summary>
     Private Sub printFreeForm(e As PrintPageEventArgs)
         Dim divider As Integer = 40
@@ -69,18 +71,17 @@ Public Class frmPreview
         ' Integer division, so a width of 601 with 3 graphs per row gives 200 each.
         Dim drawingSize As New Size(imageRect.Width \ intGraphsInPage, imageRect.Height)
         'Draw graph
-        For i As Integer = 0 To Graphs.Count - 1 Step intGraphsInPage
-            e = New PrintPageEventArgs(e.Graphics, e.MarginBounds, New Rectangle(0, 0, e.PageBounds.Width, e.PageBounds.Height), e.PageSettings)
-            For j As Integer = 0 To intGraphsInPage - 1
-                ' A partly filled last row skips the empty slots. For example, 5 graphs at 2 per
-                ' row leaves one graph in the last row.
-                If i + j < Graphs.Count Then
-                    e.Graphics.DrawImage(Graphs(i + j), New Rectangle(New Point(imageRect.X + (j * drawingSize.Width), imageRect.Y), drawingSize))
-                    e.Graphics.DrawRectangle(Pens.Black, New Rectangle(New Point(imageRect.X + (j * drawingSize.Width), imageRect.Y), drawingSize))
-                End If
-            Next
-            If i + intGraphsInPage < Graphs.Count Then e.HasMorePages = True
+        Dim i As Integer = mintPage * intGraphsInPage
+        mintPage += 1
+        For j As Integer = 0 To intGraphsInPage - 1
+            ' A partly filled last row skips the empty slots. For example, 5 graphs at 2 per
+            ' row leaves one graph in the last row.
+            If i + j < Graphs.Count Then
+                e.Graphics.DrawImage(Graphs(i + j), New Rectangle(New Point(imageRect.X + (j * drawingSize.Width), imageRect.Y), drawingSize))
+                e.Graphics.DrawRectangle(Pens.Black, New Rectangle(New Point(imageRect.X + (j * drawingSize.Width), imageRect.Y), drawingSize))
+            End If
         Next
+        If i + intGraphsInPage < Graphs.Count Then e.HasMorePages = True
 
     End Sub
 

@@ -62,9 +62,10 @@ Public Class frmReportManager
         tvOptions.ForeColor = Color.White
         tvOptions.BackColor = Color.LightSlateGray
 
-        ' Stored strings are applied only when strBasic has at least 6 characters. Otherwise the
-        ' defaults apply: every item checked, Auto Save, and 1 chart per page.
-        If Len(strBasic) >= 6 Then
+        ' Stored strings are applied only when strBasic and strAdvanced together hold 6 characters,
+        ' as FormClosing saves them with a charts-per-page. Otherwise the defaults apply: every item
+        ' checked, Auto Save, and 1 chart per page.
+        If Len(strBasic & strAdvanced) >= 6 Then
             If Microsoft.VisualBasic.Mid(strBasic, 1, 1) = "1" Then
                 tvOptions.Nodes.Item(0).Checked = True
                 tvOptions.Nodes.Item(0).ExpandAll()

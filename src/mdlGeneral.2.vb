@@ -6,13 +6,13 @@ Imports System.Windows.Forms
 
 Imports JallaZa.mdlGeneral
 
-Public Module mdlGeneral
+Partial Public Module mdlGeneral
 
     ''' <summary>
     ''' As a Structure, this dataset is copied on assignment and ByVal passing, so changes made
     ''' through a copy stay local.
     ''' </summary>
-    Public Structure stCPT_Dataset
+    Partial Public Structure stCPT_Dataset
 
         Public Sub Init()
 

@@ -2,7 +2,7 @@ Imports C1.Win.C1FlexGrid
 Imports C1.Win.C1Chart
 Imports JaldetiaTools
 
-Public Module mdlGeneral
+Partial Public Module mdlGeneral
 
     Public CurrentDataset As stCPT_Dataset
     Public myProject As New JaldetiaTools.Project(False)
@@ -374,6 +374,19 @@ Public Module mdlGeneral
         Public Delimeter As enDelimeter
 
         Public Z_col, qc_col, fs_col, u2_col, vs_col As Single, HeaderLines As Integer
+
+        ''' <summary>
+        ''' The fields of one line of the file, split by the delimiter; runs of spaces count as one.
+        ''' </summary>
+        Public Function SplitLine(strLine As String) As String()
+            Select Case Delimeter
+                Case enDelimeter.Semicolon : Return strLine.Split(";"c)
+                Case enDelimeter.Tab : Return strLine.Split(vbTab)
+                Case enDelimeter.Space : Return strLine.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+                Case enDelimeter.Pipe : Return strLine.Split("|"c)
+                Case Else : Return strLine.Split(","c)
+            End Select
+        End Function
     End Structure
 
 #End Region
@@ -472,7 +485,7 @@ Public Module mdlGeneral
 
     Public IsLoadingProject As Boolean = False
 
-    Public Structure stCPT_Dataset
+    Partial Public Structure stCPT_Dataset
         Public Properties As stFileProperties
         Public DataTable As DataTable
         Public AnalysisError As Boolean, sngErrorRatio As Single
@@ -480,8 +493,36 @@ Public Module mdlGeneral
         Public Function ExportToFile() As Boolean
             Return Nothing
         End Function
+        ''' <summary>
+        ''' Fills DataTable from Properties' file with the columns z, qc, fs, u2 and vs (where their column
+        ''' numbers, counted from 1, are set), skipping the header lines. When a data line can't be read it
+        ''' returns False, sets strErrorMSG and changes nothing.
+        ''' </summary>
         Public Function ImportFromFile() As Boolean
-            Return Nothing
+            Dim strNames() As String = {"z", "qc", "fs", "u2", "vs"}
+            Dim intCols() As Integer = {Properties.Z_col, Properties.qc_col, Properties.fs_col, Properties.u2_col, Properties.vs_col}
+            Dim tbl As New DataTable
+            For c As Integer = 0 To 4
+                If intCols(c) > 0 Then tbl.Columns.Add(strNames(c), GetType(Single))
+            Next
+            Dim strLines() As String = IO.File.ReadAllLines(Properties.FileName)
+            For n As Integer = Properties.HeaderLines To strLines.Length - 1
+                If strLines(n).Trim() = "" Then Continue For
+                Dim strFields() As String = Properties.SplitLine(strLines(n))
+                Dim row As DataRow = tbl.NewRow()
+                For c As Integer = 0 To 4
+                    If intCols(c) = 0 Then Continue For
+                    Dim sngValue As Single
+                    If intCols(c) > strFields.Length OrElse Not Single.TryParse(strFields(intCols(c) - 1), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, sngValue) Then
+                        strErrorMSG = "Line " & (n + 1) & " of " & Properties.FileName & " could not be read."
+                        Return False
+                    End If
+                    row(strNames(c)) = sngValue
+                Next
+                tbl.Rows.Add(row)
+            Next
+            DataTable = tbl
+            Return True
         End Function
     End Structure
     Public Structure stSite

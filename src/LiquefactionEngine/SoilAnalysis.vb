@@ -549,6 +549,9 @@ Partial Friend Class SoilAnalysis 'CPT Data Class
         End Sub
     End Structure
 
+    Public Class LayerSpec
+    End Class
+
     ''' <summary>
     ''' Like the other Structures here, assigning a SiteLayer copies each of its fields, so changes
     ''' to the copy leave the source untouched.
