@@ -11,8 +11,9 @@ Friend Module UiHelper
     ''' given, and clicks its button (or toolbar button) whose text is strButton. It answers once.
     ''' </summary>
     Friend Function Click(strTitle As String, strButton As String, Optional strFile As String = Nothing) As Func(Of Boolean)
+        Dim finder As Func(Of Form) = Window(strTitle)
         Return Function()
-                   Dim frm As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Text = strTitle)
+                   Dim frm As Form = finder()
                    If frm Is Nothing Then Return False
                    Dim controls As List(Of Control) = AllControls(frm)
                    If strFile IsNot Nothing Then
@@ -33,11 +34,26 @@ Friend Module UiHelper
     ''' A step that runs check on the shown window titled strTitle, once.
     ''' </summary>
     Friend Function Look(strTitle As String, check As Action(Of Form)) As Func(Of Boolean)
+        Dim finder As Func(Of Form) = Window(strTitle)
         Return Function()
-                   Dim frm As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Text = strTitle)
+                   Dim frm As Form = finder()
                    If frm Is Nothing Then Return False
                    check(frm)
                    Return True
+               End Function
+    End Function
+
+    ''' <summary>
+    ''' Finds the shown window titled strTitle, from the second tick that sees it on, so that its Load and
+    ''' Shown handlers have run.
+    ''' </summary>
+    Private Function Window(strTitle As String) As Func(Of Form)
+        Dim seen As Form = Nothing
+        Return Function()
+                   Dim frm As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Text = strTitle)
+                   If frm Is seen Then Return frm
+                   seen = frm
+                   Return Nothing
                End Function
     End Function
 
