@@ -90,6 +90,8 @@ Public Class frmPreview
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+        ' Mono's preview control leaves its own controller on the document, so set the printer's again.
+        PrintDoc.PrintController = New StandardPrintController()
         PrintDoc.Print()
     End Sub
 

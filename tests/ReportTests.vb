@@ -117,6 +117,18 @@ Public Class ReportTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub PreviewPrint_WritesThePagesToThePrinter()
+        Dim strFolder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim started As Date = Now.AddSeconds(-1)
+        Dim frm As New frmPreview With {.Graphs = New List(Of Image) From {New Bitmap(20, 20)}, .intGraphsInPage = 1, .ReportTitle = "Report"}
+        frm.Show()
+        Application.DoEvents()
+        frm.btnPrint.PerformClick()
+        ' The PDF printer names its file after the document, so a new print may write over an old file.
+        WaitFor(Function() Directory.Exists(strFolder) AndAlso Directory.GetFiles(strFolder, "*.pdf").Any(Function(f) File.GetLastWriteTime(f) > started))
+    End Sub
+
     Private Shared Function OptionsShown(f As Form) As String
         With CType(f, frmReportManager)
             Dim nodes = .tvOptions.Nodes
