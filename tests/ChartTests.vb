@@ -4,15 +4,7 @@ Imports C1.Win.C1Chart
 ''' The overlay, the SBT chart and the two plot windows.
 ''' </summary>
 Public Class ChartTests
-    Implements IDisposable
-
-    Public Sub New()
-        ResetProgram()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ResetProgram()
-    End Sub
+    Inherits ProgramTests
 
     <Fact>
     Public Sub Overlay_ListsTheHoles_AndRefreshDrawsASeriesPerHoleShowingTheTickedOnes()

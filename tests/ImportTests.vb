@@ -2,15 +2,7 @@
 ''' The start (the welcome dialog and the main window) and importing a CPT file.
 ''' </summary>
 Public Class ImportTests
-    Implements IDisposable
-
-    Public Sub New()
-        ResetProgram()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ResetProgram()
-    End Sub
+    Inherits ProgramTests
 
     <Fact>
     Public Sub WelcomeButtons_KeepTheirResultCodeAndClose()
@@ -48,20 +40,28 @@ Public Class ImportTests
     <Fact>
     Public Sub WelcomeOpen_ImportsTheChosenFileThroughTheImportDialog()
         Dim strFile As String = WriteDataFile("0.5,1.2,0.02,0.01", "1.0,2.5,0.04,0.02", "1.5,3.5,0.05,0.03")
-        Dim previewRows As Integer
+        Dim previewRows As New List(Of Integer)
         Dim steps = Answer(Click("Welcome", "Open"), Click("Open a CPT data file", "Open", strFile),
-                           Look("Open a file", Sub(f) previewRows = CType(CType(f, frmImportCPT).dgDataPreview.DataSource, DataTable).Rows.Count),
+                           Look("Open a file", Sub(f)
+                                                   With CType(f, frmImportCPT)
+                                                       previewRows.Add(CType(.dgDataPreview.DataSource, DataTable).Rows.Count)
+                                                       .txtHeaderLines.Text = "1"
+                                                       previewRows.Add(CType(.dgDataPreview.DataSource, DataTable).Rows.Count)
+                                                   End With
+                                               End Sub),
                            Click("Open a file", "Submit"))
         Dim main As New frmMain
         main.Show()
         WaitFor(Function() objSoundData.Count = 1)
         Assert.Empty(steps)
-        Assert.Equal(3, previewRows)
+        ' A header line typed into the dialog drops the first line from the preview and the import.
+        Assert.Equal({3, 2}, previewRows)
         Assert.Equal(strFile, CurrentDataset.Properties.FileName)
-        Assert.Equal(2.5!, CurrentDataset.DataTable.Rows(1)("qc"))
-        Assert.Equal(0.03!, CurrentDataset.DataTable.Rows(2)("u2"))
+        Assert.Equal(1, CurrentDataset.Properties.HeaderLines)
+        Assert.Equal(2.5!, CurrentDataset.DataTable.Rows(0)("qc"))
+        Assert.Equal(0.03!, CurrentDataset.DataTable.Rows(1)("u2"))
         Assert.Equal({"qc", "fs", "u2"}, objSoundData(0).Participant.Select(Function(p) p.ParticipantName))
-        Assert.Equal({0.5, 1.0, 1.5}, objSoundData(0).Value(0))
+        Assert.Equal({1.0, 1.5}, objSoundData(0).Value(0))
         main.Dispose()
     End Sub
 

@@ -4,17 +4,9 @@ Imports System.Drawing.Printing
 ''' Edit data, the print preview and the report options.
 ''' </summary>
 Public Class ReportTests
-    Implements IDisposable
+    Inherits ProgramTests
 
     Private Const strReports As String = "JaldetiaBioutilies Reports"
-
-    Public Sub New()
-        ResetProgram()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ResetProgram()
-    End Sub
 
     ''' <summary>
     ''' Draws each page on a bitmap of its own.

@@ -118,3 +118,19 @@ Friend Module UiHelper
     End Sub
 
 End Module
+
+''' <summary>
+''' Tests of the program's windows start and end with no data and no window left open.
+''' </summary>
+Public MustInherit Class ProgramTests
+    Implements IDisposable
+
+    Protected Sub New()
+        ResetProgram()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ResetProgram()
+    End Sub
+
+End Class
