@@ -110,9 +110,10 @@ Public Class frmMain
         strBasic = frm.strBasic
         strAdvanced = frm.strAdvanced
 
+        Dim overlay As frmOverlay = getOverlay()
         Dim frmReport As New frmPreview With {.ReportTitle = Path.GetFileName(CurrentDataset.Properties.FileName),
             .intGraphsInPage = Math.Max(Val(frm.txtCharts_Page.Text), 1),
-            .Graphs = (From ch In {getOverlay().FirstChart, OverlayWindow.SecondChart, OverlayWindow.ThirdChart} Select getPicture(ch)).ToList()}
+            .Graphs = (From ch In {overlay.FirstChart, overlay.SecondChart, overlay.ThirdChart} Select getPicture(ch)).ToList()}
         frmReport.Show()
     End Sub
 
