@@ -20,7 +20,19 @@ Public Class frmPreview
     Private Sub prnDoc_PrintPage(ByVal sender As Object, _
         ByVal ev As System.Drawing.Printing.PrintPageEventArgs) _
         Handles PrintDoc.PrintPage
-        printFreeForm(ev)
+        ' Mono's printer Graphics reports an empty VisibleClipBounds, which printFreeForm lays the page
+        ' out in, so there the page is laid out on a bitmap of the page's size and that is printed.
+        If Not ev.Graphics.VisibleClipBounds.IsEmpty Then
+            printFreeForm(ev)
+            Return
+        End If
+        Dim page As New Bitmap(ev.PageBounds.Width, ev.PageBounds.Height)
+        Using g As Graphics = Graphics.FromImage(page)
+            Dim pageArgs As New PrintPageEventArgs(g, ev.MarginBounds, ev.PageBounds, ev.PageSettings)
+            printFreeForm(pageArgs)
+            ev.HasMorePages = pageArgs.HasMorePages
+        End Using
+        ev.Graphics.DrawImage(page, ev.PageBounds)
     End Sub
 
     Private Sub frmPreview_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -110,15 +110,29 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub PreviewPrint_WritesThePagesToThePrinter()
+    Public Sub PreviewPrint_WritesThePagesWithTheirGraphsToThePrinter()
         Dim strFolder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Dim started As Date = Now.AddSeconds(-1)
-        Dim frm As New frmPreview With {.Graphs = New List(Of Image) From {New Bitmap(20, 20)}, .intGraphsInPage = 1, .ReportTitle = "Report"}
+        Dim graph As New Bitmap(20, 20)
+        Using g As Graphics = Graphics.FromImage(graph)
+            g.Clear(Color.Red)
+        End Using
+        Dim frm As New frmPreview With {.Graphs = New List(Of Image) From {graph}, .intGraphsInPage = 1, .ReportTitle = "Report"}
         frm.Show()
         Application.DoEvents()
         frm.btnPrint.PerformClick()
         ' The PDF printer names its file after the document, so a new print may write over an old file.
-        WaitFor(Function() Directory.Exists(strFolder) AndAlso Directory.GetFiles(strFolder, "*.pdf").Any(Function(f) File.GetLastWriteTime(f) > started))
+        Dim written As Func(Of String) = Function() If(Not Directory.Exists(strFolder), Nothing,
+            Directory.GetFiles(strFolder, "*.pdf").FirstOrDefault(Function(f) File.GetLastWriteTime(f) > started AndAlso File.ReadAllText(f).TrimEnd().EndsWith("%%EOF")))
+        WaitFor(Function() written() IsNot Nothing)
+
+        ' Rendered, the page shows the graph where the preview does: across the page, a fifth of the way down.
+        Dim strPng As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
+        Diagnostics.Process.Start("pdftoppm", $"-r 20 -png -singlefile ""{written()}"" ""{strPng}""").WaitForExit()
+        Using page As New Bitmap(strPng & ".png")
+            Dim pixel As Color = page.GetPixel(page.Width \ 2, CInt(page.Height * 0.2))
+            Assert.True(pixel.R > 200 AndAlso pixel.G < 50 AndAlso pixel.B < 50, pixel.ToString())
+        End Using
     End Sub
 
     Private Shared Function OptionsShown(f As Form) As String
