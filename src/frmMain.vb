@@ -103,6 +103,9 @@ Public Class frmMain
 
     Private Sub mnuReportOptions_Click(sender As Object, e As EventArgs) Handles mnuReportOptions.Click
         Dim frm As New frmReportManager With {.strBasic = strBasic, .strAdvanced = strAdvanced}
+        ' Under Mono a dialog that ends by hiding itself leaves the program's other windows disabled;
+        ' one that ends through its DialogResult does not.
+        AddHandler frm.VisibleChanged, Sub() If Not frm.Visible Then frm.DialogResult = DialogResult.OK
         frm.ShowDialog(Me)
         ' Save and Cancel only hide the form; closing it rebuilds the strings when confirmed.
         frm.Close()

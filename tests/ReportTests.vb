@@ -144,10 +144,14 @@ Public Class ReportTests
     End Function
 
     <Fact>
-    Public Sub ReportOptions_AreKeptAndShownAgain_AndABlankChartsPerPageFallsBackToTheDefaults()
+    Public Sub ReportOptions_AreKeptAndShownAgain_LeaveTheWindowsEnabled_AndABlankChartsPerPageFallsBackToTheDefaults()
         Dim strFile As String = WriteDataFile("1,2,0.1,0.01", "2,3,0.2,0.02")
         Dim main As New frmMain
+        Answer(Click("Welcome", "New"))
+        main.Show()
+        WaitFor(Function() Not Application.OpenForms.OfType(Of frmWelcome)().Any())
         main.ImportCPT(strFile, True)
+        main.mnuOverlay.PerformClick()
 
         Dim steps = Answer(Look(strReports, Sub(f)
                                                 With CType(f, frmReportManager)
@@ -158,6 +162,7 @@ Public Class ReportTests
                                             End Sub), Click(strReports, "Save"))
         main.mnuReportOptions.PerformClick()
         Assert.Empty(steps)
+        Assert.True(main.Enabled AndAlso main.OverlayWindow.Enabled)
         Dim preview As frmPreview = Application.OpenForms.OfType(Of frmPreview)().Single()
         Assert.Equal(Path.GetFileName(strFile), preview.ReportTitle)
         Assert.Equal(2, preview.intGraphsInPage)
@@ -170,6 +175,7 @@ Public Class ReportTests
         main.mnuReportOptions.PerformClick()
         Assert.Empty(steps)
         Assert.Equal("101102", strShown)
+        Assert.True(main.Enabled AndAlso main.OverlayWindow.Enabled)
         Assert.Empty(Application.OpenForms.OfType(Of frmPreview)())
 
         steps = Answer(Look(strReports, Sub(f) CType(f, frmReportManager).txtCharts_Page.Text = ""), Click(strReports, "Save"))
