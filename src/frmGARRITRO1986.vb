@@ -7,6 +7,7 @@ Imports System.Drawing.Imaging
 ''' </summary>
 Public Class frmGARRITRO1986
     Public Declare Function GetWindowDC Lib "user32" Alias "GetWindowDC" (ByVal hwnd As IntPtr) As IntPtr
+    Private Declare Function ReleaseDC Lib "user32" (ByVal hwnd As IntPtr, ByVal hdc As IntPtr) As Integer
 
     Private Declare Auto Function BitBlt Lib "gdi32.dll" (ByVal hdcDest As IntPtr, _
                                                          ByVal xDest As Integer, _
@@ -39,8 +40,9 @@ Public Class frmGARRITRO1986
         ' Nothing is drawn until there are at least six points, which means an upper bound of 5.
         If UBound(SBTdata) < 5 Then Exit Sub
 
-        Dim p As New Pen(Color.DeepSkyBlue, 2)
-        e.Graphics.DrawLines(p, SBTdata)
+        Using p As New Pen(Color.DeepSkyBlue, 2)
+            e.Graphics.DrawLines(p, SBTdata)
+        End Using
     End Sub
 
 
@@ -59,15 +61,15 @@ Public Class frmGARRITRO1986
         ' A cancelled dialog leaves FileName empty, which compares equal to Nothing, so no file is
         ' written.
         If strFileName <> Nothing Then
-            Dim myImage As Bitmap = ScreenShot()
-            myImage.Save(strFileName)
+            Using myImage As Bitmap = ScreenShot()
+                myImage.Save(strFileName, ImageFormat.Jpeg)
+            End Using
         End If
 
     End Sub
 
     ''' <summary>
-    ''' GetWindowDC covers the whole window, title bar included, so the copied area starts at the
-    ''' window's outer corner, not at the label.
+    ''' Copies lblScale, the plot, from the label's own window.
     ''' </summary>
     Private Function ScreenShot() As Bitmap
         Dim grab_Bitmap As New Bitmap(lblScale.Width, lblScale.Height)
@@ -76,8 +78,9 @@ Public Class frmGARRITRO1986
         Dim source_Surface As IntPtr
         grab_Graphics = Graphics.FromImage(grab_Bitmap)
         dest_Surface = grab_Graphics.GetHdc()
-        source_Surface = GetWindowDC(Me.Handle)
+        source_Surface = GetWindowDC(lblScale.Handle)
         BitBlt(dest_Surface, 0, 0, lblScale.Width, lblScale.Height, source_Surface, 0, 0, 13369376)
+        ReleaseDC(lblScale.Handle, source_Surface)
         grab_Graphics.ReleaseHdc(dest_Surface)
         grab_Graphics.Dispose()
         Return grab_Bitmap

@@ -168,7 +168,7 @@ Partial Class frmImportCPT
         '
         Me.cmbInput_qc.FormattingEnabled = True
         Me.cmbInput_qc.Items.AddRange(New Object() {"Kpa", "Kg/m2", "Ton/ft2"})
-        Me.cmbInput_qc.Location = New System.Drawing.Point(183, 7)
+        Me.cmbInput_qc.Location = New System.Drawing.Point(183, 186)
         Me.cmbInput_qc.Name = "cmbInput_qc"
         Me.cmbInput_qc.Size = New System.Drawing.Size(72, 21)
         Me.cmbInput_qc.TabIndex = 113
@@ -178,7 +178,7 @@ Partial Class frmImportCPT
         '
         Me.cmbInput_Length.FormattingEnabled = True
         Me.cmbInput_Length.Items.AddRange(New Object() {"m", "ft"})
-        Me.cmbInput_Length.Location = New System.Drawing.Point(183, 32)
+        Me.cmbInput_Length.Location = New System.Drawing.Point(183, 161)
         Me.cmbInput_Length.Name = "cmbInput_Length"
         Me.cmbInput_Length.Size = New System.Drawing.Size(72, 21)
         Me.cmbInput_Length.TabIndex = 112
@@ -443,7 +443,7 @@ Partial Class frmImportCPT
         Me.GroupBox1.Controls.Add(Me.Label3)
         Me.GroupBox1.Controls.Add(Me.Label4)
         Me.GroupBox1.Controls.Add(Me.txtHeaderLines)
-        Me.GroupBox1.Location = New System.Drawing.Point(15, 34)
+        Me.GroupBox1.Location = New System.Drawing.Point(5, 215)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(266, 134)
         Me.GroupBox1.TabIndex = 142

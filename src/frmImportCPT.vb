@@ -135,15 +135,16 @@ OpenFailed:
     ''' <summary>
     ''' Each line loses its first CInt(length / 3) - 4 characters. For example, a 30-character line
     ''' loses 6, and a 35-character line loses 8, because CInt rounds 11.67 up to 12. Lines shorter
-    ''' than 11 characters make Substring throw. More than 20 lines overrun result.
+    ''' than 14 characters lose none.
     ''' </summary>
     Private Function FillDataOnColumns_Fixedwidth(Data As String, Col As String, blnHasHeaders As Boolean) As String
         Dim strArr() As String
-        Dim result(19) As String
+        Dim result() As String
         strArr = Data.Split(vbLf)
+        ReDim result(strArr.Length - 1)
         For I = 0 To strArr.Length - 1
-            result(I) = strArr(I).Substring(0, CInt(strArr(I).Length / 3) - 4)
-            strArr(I) = strArr(I).Remove(0, CInt(strArr(I).Length / 3) - 4)
+            result(I) = strArr(I).Substring(0, Math.Max(CInt(strArr(I).Length / 3) - 4, 0))
+            strArr(I) = strArr(I).Remove(0, Math.Max(CInt(strArr(I).Length / 3) - 4, 0))
         Next
         Return Strings.Join(strArr, vbLf)
     End Function

@@ -107,8 +107,6 @@ Public Class frmMain
         ' one that ends through its DialogResult does not.
         AddHandler frm.VisibleChanged, Sub() If Not frm.Visible Then frm.DialogResult = DialogResult.OK
         frm.ShowDialog(Me)
-        ' Save and Cancel only hide the form; closing it rebuilds the strings when confirmed.
-        frm.Close()
         If Not frm.blnConfirmed Then Exit Sub
         strBasic = frm.strBasic
         strAdvanced = frm.strAdvanced

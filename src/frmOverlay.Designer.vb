@@ -99,7 +99,7 @@ Partial Class frmOverlay
         '
         'ThirdChart
         '
-        Me.ThirdChart.Location = New System.Drawing.Point(602, 525)
+        Me.ThirdChart.Location = New System.Drawing.Point(602, 548)
         Me.ThirdChart.Name = "ThirdChart"
         Me.ThirdChart.PropBag = resources.GetString("ch3.PropBag")
         Me.ThirdChart.Size = New System.Drawing.Size(416, 234)
@@ -187,7 +187,7 @@ Partial Class frmOverlay
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1027, 558)
+        Me.ClientSize = New System.Drawing.Size(1027, 790)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.lnkAll)
         Me.Controls.Add(Me.btnRefresh)

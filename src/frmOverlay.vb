@@ -171,6 +171,8 @@ Public Class frmOverlay
 
             .ChartArea.AxisX.UnitMajor = 2
 
+            .ChartArea.AxisX.Text = Xtitle
+
 
             .Refresh()
             .Visible = True
@@ -178,6 +180,8 @@ Public Class frmOverlay
             .ResumeLayout()
 
         End With
+
+        mut1.ReleaseMutex()
 
     End Sub
     Private Sub frmOverlay_Load(e As Object, i As EventArgs) Handles MyBase.Load
@@ -187,7 +191,7 @@ Public Class frmOverlay
         Dim objSD As clsCPTSoundData
         Dim objPart As clsParticipant
 
-        If objSoundData Is Nothing Then Exit Sub
+        If objSoundData Is Nothing Then Me.ResumeLayout() : Exit Sub
 
         ' Each sounding's zero-based number, ticked, as DrawChart reads them.
         For k As Integer = 0 To objSoundData.Count - 1

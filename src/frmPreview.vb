@@ -55,21 +55,26 @@ Public Class frmPreview
         ' height of 1000 gives 400.
         Dim imageRect As New Rectangle(rect.X, rect.Y + rect.Height + divider, e.Graphics.VisibleClipBounds.Width, e.Graphics.VisibleClipBounds.Height * 0.4)
         Dim rectF As New RectangleF(rect.X, rect.Y + rect.Height, rect.Width, rect.Height)
-        e.Graphics.DrawString(ReportTitle, New Font("Arial", 14, FontStyle.Bold), Brushes.Black, rectF)
+        Using fntTitle As New Font("Arial", 14, FontStyle.Bold)
+            e.Graphics.DrawString(ReportTitle, fntTitle, Brushes.Black, rectF)
+        End Using
 
         If InsertAssumptions Then
-            rectF = New RectangleF(rect.X, rect.Y + rect.Height + 20, rect.Width, 25)
+            rectF = New RectangleF(rect.X, rect.Y + rect.Height + 20, e.Graphics.VisibleClipBounds.Width, 25)
             e.Graphics.FillRectangle(Brushes.Lavender, rectF)
             rectF = New RectangleF(rect.X, rect.Y + rect.Height + 20, rect.Width, 25)
-            e.Graphics.DrawString("Assumption", New Font("Arial", 9, FontStyle.Regular), Brushes.Black, rectF)
+            Using fntHeader As New Font("Arial", 9, FontStyle.Regular)
+                e.Graphics.DrawString("Assumption", fntHeader, Brushes.Black, rectF)
+            End Using
 
             ' The assumption text reuses the image slot, moved down by 10% and shrunk to 80%. With
             ' a 400 slot the text box starts 40 lower and is 320 high.
             imageRect = New Rectangle(imageRect.X, imageRect.Y + (imageRect.Height * 0.1), imageRect.Width, imageRect.Height * 0.8)
-            Dim strFormat As New StringFormat()
-            strFormat.Alignment = StringAlignment.Near
-            strFormat.LineAlignment = StringAlignment.Near
-            e.Graphics.DrawString(AssumptionText, New Font("Arial", 10, FontStyle.Bold), Brushes.DarkSlateGray, imageRect, strFormat)
+            Using strFormat As New StringFormat(), fntText As New Font("Arial", 10, FontStyle.Bold)
+                strFormat.Alignment = StringAlignment.Near
+                strFormat.LineAlignment = StringAlignment.Near
+                e.Graphics.DrawString(AssumptionText, fntText, Brushes.DarkSlateGray, imageRect, strFormat)
+            End Using
 
             ' The graphs then start below the text plus a 10% gap (320 * 1.1 = 352), and the
             ' height is reset to 40% of the page.
@@ -136,7 +141,7 @@ Public Class frmPreview
     End Sub
 
     Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles btnPrev.Click
-        prev1.StartPage = prev1.StartPage - 1
+        prev1.StartPage = Math.Max(prev1.StartPage - 1, 0)
     End Sub
 
     Private Sub ToolStripButton2_Click_1(sender As Object, e As EventArgs) Handles btnExit.Click
@@ -163,13 +168,11 @@ Public Class frmPreview
     End Sub
 
     Private Sub btnMakePDF_Click(sender As Object, e As EventArgs) Handles btnMakePDF.Click
-        Dim PDF As New System.Drawing.Printing.PrintDocument()
+        ' The report goes to the printer chosen, so a PDF printer makes the PDF.
+        Dim PDF As System.Drawing.Printing.PrintDocument = PrintDoc
         prnPrintDialog.UseEXDialog = True
         prnPrintDialog.Document = PDF
-
-        Dim print As New PrintPreviewDialog()
-
-        print.Show()
+        If prnPrintDialog.ShowDialog() = DialogResult.OK Then btnPrint_Click(sender, e)
 
     End Sub
     Public Function getAnalysisAssumptions_Settings() As String

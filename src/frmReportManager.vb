@@ -23,7 +23,7 @@ Public Class frmReportManager
 
     Private Sub btnSave_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click
         blnConfirmed = True
-        Me.Hide()
+        Me.Close()
     End Sub
 
     ''' <summary>

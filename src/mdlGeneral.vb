@@ -665,9 +665,8 @@ Partial Public Module mdlGeneral
 
 
     Public Function getDeltaP_2_1(B As Single, L As Single, P As Single, z As Single) As Single
-        ' For nonzero P the second term reduces to 1 / z^2. Example: B = L = 2, P = 1, z = 1 gives
-        ' 4 / 9 - 1, about -0.556. z = 0 or P = 0 divides by zero.
-        getDeltaP_2_1 = (B * L / ((B + z) * (L + z) * P)) - (P / ((z ^ 2) * P))
+        ' The 2:1 method spreads P over (B + z)(L + z). Example: B = L = 2, P = 1, z = 1 gives 4 / 9.
+        getDeltaP_2_1 = P * B * L / ((B + z) * (L + z))
     End Function
 
 #End Region

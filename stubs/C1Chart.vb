@@ -1,6 +1,6 @@
 ' Stand-in for ComponentOne's C1Chart control, which no registry here serves: it draws each shown series of
-' the first chart group as a line through its Y values, in the series' symbol colour. The other members are
-' kept as they are set.
+' the first chart group as a line through its Y values, in the series' symbol colour, and the X axis title
+' below them. The other members are kept as they are set.
 Imports System.ComponentModel
 
 Namespace C1.Win.C1Chart
@@ -35,6 +35,7 @@ Namespace C1.Win.C1Chart
         Public AnnotationRotation As Integer
         Public Visible As Boolean = True
         Public UnitMajor As Double
+        Public Text As String
     End Class
 
     Public Class Area
@@ -101,6 +102,9 @@ Namespace C1.Win.C1Chart
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
+            Using fmt As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Far}
+                e.Graphics.DrawString(ChartArea.AxisX.Text, Font, Brushes.Black, ClientRectangle, fmt)
+            End Using
             Dim shown = (From s In ChartGroups(0).ChartData.SeriesList
                          Where s.Display = SeriesDisplayEnum.Show AndAlso s.Y.Values.Length > 1).ToList()
             If shown.Count = 0 Then Return

@@ -7,7 +7,7 @@ Public Class ChartTests
     Inherits ProgramTests
 
     <Fact>
-    Public Sub Overlay_ListsTheHoles_AndRefreshDrawsASeriesPerHoleShowingTheTickedOnes()
+    Public Sub Overlay_ListsTheHoles_AndRefreshDrawsASeriesPerHoleShowingTheTickedOnes_InTheWindowAndFreesTheMutex()
         Dim main As New frmMain
         main.ImportCPT(WriteDataFile("1,2,0.1,0.01", "2,3,0.2,0.02", "3,4,0.3,0.03"), True)
         main.ImportCPT(WriteDataFile("1,5,0.4,0.04", "2,6,0.5,0.05"), True)
@@ -31,6 +31,13 @@ Public Class ChartTests
         Assert.Equal({Color.Black, Color.Blue}, first.Select(Function(s) s.SymbolStyle.Color))
         Assert.Equal(0.05!, CSng(overlay.SecondChart.ChartGroups(0).ChartData.SeriesList(1).Y.Values(1)))
         Assert.True(overlay.ThirdChart.Visible)
+        Assert.True(overlay.ClientRectangle.Contains(overlay.ThirdChart.Bounds) AndAlso Not overlay.ThirdChart.Bounds.IntersectsWith(overlay.btnCancel.Bounds))
+        ' The refresh leaves the charts' mutex free for another thread.
+        Assert.True(Threading.Tasks.Task.Run(Function()
+                                 If Not mut1.WaitOne(1000) Then Return False
+                                 mut1.ReleaseMutex()
+                                 Return True
+                             End Function).Result)
 
         Dim onLinkClicked = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         onLinkClicked.Invoke(overlay.lnkAll, {New LinkLabelLinkClickedEventArgs(overlay.lnkAll.Links(0))})

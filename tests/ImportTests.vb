@@ -38,12 +38,15 @@ Public Class ImportTests
     End Sub
 
     <Fact>
-    Public Sub WelcomeOpen_ImportsTheChosenFileThroughTheImportDialog()
+    Public Sub WelcomeOpen_ImportsTheChosenFileThroughTheImportDialog_WhoseUnitBoxesCanBeChosen()
         Dim strFile As String = WriteDataFile("0.5,1.2,0.02,0.01", "1.0,2.5,0.04,0.02", "1.5,3.5,0.05,0.03")
         Dim previewRows As New List(Of Integer)
+        Dim blnUnitsShown As Boolean
         Dim steps = Answer(Click("Welcome", "Open"), Click("Open a CPT data file", "Open", strFile),
                            Look("Open a file", Sub(f)
                                                    With CType(f, frmImportCPT)
+                                                       blnUnitsShown = {.cmbInput_Length, .cmbInput_qc, .cmbInput_u2, .cmbInput_fs, .cmbOutput_Length, .cmbOutput_qc, .cmbOutput_u2, .cmbOutput_fs}.All(
+                                                           Function(c) f.GetChildAtPoint(c.Location + New Size(c.Width \ 2, c.Height \ 2)) Is c)
                                                        previewRows.Add(CType(.dgDataPreview.DataSource, DataTable).Rows.Count)
                                                        .txtHeaderLines.Text = "1"
                                                        previewRows.Add(CType(.dgDataPreview.DataSource, DataTable).Rows.Count)
@@ -56,6 +59,8 @@ Public Class ImportTests
         Assert.Empty(steps)
         ' A header line typed into the dialog drops the first line from the preview and the import.
         Assert.Equal({3, 2}, previewRows)
+        ' Each unit box lies in front, where it can be chosen.
+        Assert.True(blnUnitsShown)
         Assert.Equal(strFile, CurrentDataset.Properties.FileName)
         Assert.Equal(1, CurrentDataset.Properties.HeaderLines)
         Assert.Equal(2.5!, CurrentDataset.DataTable.Rows(0)("qc"))

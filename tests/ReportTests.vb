@@ -110,7 +110,7 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub PreviewPrint_WritesThePagesWithTheirGraphsToThePrinter()
+    Public Sub PreviewPrintAndMakePDF_WriteThePagesWithTheirGraphsToThePrinter()
         Dim strFolder As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Dim started As Date = Now.AddSeconds(-1)
         Dim graph As New Bitmap(20, 20)
@@ -120,10 +120,20 @@ Public Class ReportTests
         Dim frm As New frmPreview With {.Graphs = New List(Of Image) From {graph}, .intGraphsInPage = 1, .ReportTitle = "Report"}
         frm.Show()
         Application.DoEvents()
+        ' Prev on the first page stays there.
+        frm.btnPrev.PerformClick()
+        Assert.Equal(0, frm.prev1.StartPage)
         frm.btnPrint.PerformClick()
         ' The PDF printer names its file after the document, so a new print may write over an old file.
         Dim written As Func(Of String) = Function() If(Not Directory.Exists(strFolder), Nothing,
             Directory.GetFiles(strFolder, "*.pdf").FirstOrDefault(Function(f) File.GetLastWriteTime(f) > started AndAlso File.ReadAllText(f).TrimEnd().EndsWith("%%EOF")))
+        WaitFor(Function() written() IsNot Nothing)
+
+        ' Make PDF prints the report on the printer chosen in the print dialog.
+        started = File.GetLastWriteTime(written())
+        Dim steps = Answer(Click("Print", "OK"))
+        frm.btnMakePDF.PerformClick()
+        Assert.Empty(steps)
         WaitFor(Function() written() IsNot Nothing)
 
         ' Rendered, the page shows the graph where the preview does: across the page, a fifth of the way down.

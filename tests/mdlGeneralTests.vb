@@ -100,9 +100,9 @@ Public Class mdlGeneralTests
     End Sub
 
     <Fact>
-    Public Sub getDeltaP_2_1_GivesTheWorkedFigureAndDividesByZeroAtZeroDepth()
-        Near(-0.55556, getDeltaP_2_1(2, 2, 1, 1))
-        Assert.True(Single.IsNaN(getDeltaP_2_1(2, 2, 1, 0)) OrElse Single.IsInfinity(getDeltaP_2_1(2, 2, 1, 0)))
+    Public Sub getDeltaP_2_1_SpreadsTheLoadTwoToOne_AndKeepsItWholeAtTheFooting()
+        Near(0.44444, getDeltaP_2_1(2, 2, 1, 1))
+        Near(3.0, getDeltaP_2_1(2, 2, 3, 0))
     End Sub
 
 End Class

@@ -36,7 +36,7 @@ Namespace Global.JaldetiaTools
         Public objSoundData As New List(Of clsCPTSoundData)
 
         ''' <summary>
-        ''' Taken by DrawChart and never released; a Mutex may be taken again by the thread that owns it.
+        ''' Held by DrawChart while it redraws a chart.
         ''' </summary>
         Public mut1 As New Threading.Mutex()
 
