@@ -82,7 +82,7 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuSBT_Click(sender As Object, e As EventArgs) Handles mnuSBT.Click
-        Dim frm As New frmGARRITRO1986 With {.SBTdata = {}}
+        Dim frm As New frmSBT1986 With {.SBTdata = {}}
         AddSBTpoints(AddressOf frm.AddPoint)
         frm.Show()
     End Sub

@@ -55,7 +55,7 @@ Partial Public Module mdlGeneral
         Dim Method As enOCR
         Public k As Single
     End Structure
-    Public Structure stGARRITRO
+    Public Structure stSBT
         Public Zone1986, ZoneN, N60, N1_60 As Integer
         Public Description As String
         Public UnitWeight, Ic, SigmaV, SigmaVeff As Single
@@ -90,7 +90,7 @@ Partial Public Module mdlGeneral
     ''' </summary>
     Public Structure stCPTpoint
         Public z, dz, qc, fs, u2, u0, qt, _Qt, _Qtn As Single
-        Public GARRITRO As stGARRITRO, GARRITRO7 As stGARRITRO
+        Public SBT As stSBT, SBT7 As stSBT
         Public LCPC As stLCPCparams
         Public Ic, Psi, Rf As Single, Fr As Single
         Public FinesContent As Single, FineCoarse_Type As enSoilTypes, Su, St, OCR As Single

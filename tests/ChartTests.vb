@@ -51,7 +51,7 @@ Public Class ChartTests
         Dim expected() As PointF = {New PointF(12.5, 2), New PointF(3.125, 4)}
 
         main.mnuSBT.PerformClick()
-        Assert.Equal(expected, Application.OpenForms.OfType(Of frmGARRITRO1986)().Single().SBTdata)
+        Assert.Equal(expected, Application.OpenForms.OfType(Of frmSBT1986)().Single().SBTdata)
         For i As Integer = 1 To 2
             main.mnuPlotGrid.PerformClick()
             main.mnuPlotSave.PerformClick()

@@ -5,7 +5,7 @@ Imports System.Drawing.Imaging
 ''' <summary>
 ''' Plots SBTdata as one polyline on lblScale and saves a screen copy of it as an image file.
 ''' </summary>
-Public Class frmGARRITRO1986
+Public Class frmSBT1986
     Public Declare Function GetWindowDC Lib "user32" Alias "GetWindowDC" (ByVal hwnd As IntPtr) As IntPtr
     Private Declare Function ReleaseDC Lib "user32" (ByVal hwnd As IntPtr, ByVal hdc As IntPtr) As Integer
 
@@ -86,7 +86,7 @@ Public Class frmGARRITRO1986
         Return grab_Bitmap
     End Function
 
-    Private Sub frmGARRITRO1986_FormClosing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.FormClosing
+    Private Sub frmSBT1986_FormClosing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.FormClosing
         Me.Hide()
     End Sub
 End Class

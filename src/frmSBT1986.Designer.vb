@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frmGARRITRO1986
+Partial Class frmSBT1986
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -64,7 +64,7 @@ Partial Class frmGARRITRO1986
         Me.lblCopyRight.TabIndex = 3
         Me.lblCopyRight.Text = "CopyRight-Alex Morgan, 2013"
         '
-        'frmGARRITRO1986
+        'frmSBT1986
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -74,7 +74,7 @@ Partial Class frmGARRITRO1986
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.lblScale)
-        Me.Name = "frmGARRITRO1986"
+        Me.Name = "frmSBT1986"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Harlow Segments Calibration"
         Me.ResumeLayout(False)
