@@ -15,7 +15,7 @@ Public Class frmOverlay
         ' Add any initialization after the InitializeComponent() call.
 
     End Sub
-    Private Sub Button1_Click(e As Object, i As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
     End Sub
 
@@ -184,7 +184,7 @@ Public Class frmOverlay
         mut1.ReleaseMutex()
 
     End Sub
-    Private Sub frmOverlay_Load(e As Object, i As EventArgs) Handles MyBase.Load
+    Private Sub frmOverlay_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.SuspendLayout()
 
@@ -232,10 +232,10 @@ Public Class frmOverlay
 
     End Sub
 
-    Private Sub InsertDataClick(e As Object, i As EventArgs)
+    Private Sub InsertDataClick(sender As Object, e As EventArgs)
     End Sub
 
-    Private Sub CloseClick(e As Object, i As EventArgs)
+    Private Sub CloseClick(sender As Object, e As EventArgs)
     End Sub
 
     Private Sub btnRefresh_Click(sender As Object, e As EventArgs) Handles btnRefresh.Click
@@ -260,7 +260,7 @@ Public Class frmOverlay
 
     End Sub
 
-    Private Sub lnkAll_LinkClicked(e As Object, i As EventArgs) Handles lnkAll.LinkClicked
+    Private Sub lnkAll_LinkClicked(sender As Object, e As EventArgs) Handles lnkAll.LinkClicked
 
         Dim k As Integer
         Dim m As Integer = lstTestHoles.Items.Count - 1
@@ -275,12 +275,12 @@ Public Class frmOverlay
 
     End Sub
 
-    Private Sub OnLinkClicked(e As Object, i As LinkLabelLinkClickedEventArgs)
+    Private Sub OnLinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
 
     End Sub
 
 
-    Private Sub frmOverlay_Closing(e As Object, i As CancelEventArgs) Handles Me.Closing
+    Private Sub frmOverlay_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
     End Sub
 
 

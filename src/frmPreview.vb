@@ -17,7 +17,7 @@ Public Class frmPreview
     Public intGraphsInPage As Byte
     Public ReportTitle As String
 
-    Private Sub prnDoc_PrintPage(ByVal sender As Object, _
+    Private Sub PrintDoc_PrintPage(ByVal sender As Object, _
         ByVal ev As System.Drawing.Printing.PrintPageEventArgs) _
         Handles PrintDoc.PrintPage
         ' Mono's printer Graphics reports an empty VisibleClipBounds, which printFreeForm lays the page
@@ -38,7 +38,7 @@ Public Class frmPreview
     Private Sub frmPreview_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
 
-    Private Sub prev1_BeginPrint(sender As Object, e As CancelEventArgs) Handles PrintDoc.BeginPrint
+    Private Sub PrintDoc_BeginPrint(sender As Object, e As CancelEventArgs) Handles PrintDoc.BeginPrint
         mintPage = 0
     End Sub
 
@@ -112,39 +112,39 @@ Public Class frmPreview
         PrintDoc.Print()
     End Sub
 
-    Private Sub pcent(ByVal e As Object, ByVal i As System.EventArgs) Handles Zoom50MenuItem.Click
+    Private Sub Zoom50MenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Zoom50MenuItem.Click
         Me.prev1.Zoom = 0.5
     End Sub
 
-    Private Sub pcent2(ByVal e As Object, ByVal i As System.EventArgs) Handles Zoom100MenuItem.Click
+    Private Sub Zoom100MenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Zoom100MenuItem.Click
         Me.prev1.Zoom = 1.0
     End Sub
 
-    Private Sub pcent3(ByVal e As Object, ByVal i As System.EventArgs) Handles Zoom200MenuItem.Click
+    Private Sub Zoom200MenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Zoom200MenuItem.Click
         Me.prev1.Zoom = 2.0
     End Sub
 
-    Private Sub pcent4(ByVal e As Object, ByVal i As System.EventArgs) Handles Zoom400MenuItem.Click
+    Private Sub Zoom400MenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Zoom400MenuItem.Click
         Me.prev1.Zoom = 4.0
     End Sub
 
-    Private Sub Zoom50Percent(ByVal e As Object, ByVal i As System.EventArgs)
+    Private Sub Zoom50Percent(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.prev1.Zoom = 0.5
     End Sub
 
-    Private Sub PageZoom(ByVal e As Object, ByVal i As System.EventArgs) Handles PagesToolStripMenuItem.Click, PageToolStripMenuItem.Click
+    Private Sub PageZoom(ByVal sender As Object, ByVal e As System.EventArgs) Handles PagesToolStripMenuItem.Click, PageToolStripMenuItem.Click
         Me.prev1.Zoom = 0.5
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles btnNext.Click
+    Private Sub btnNext_Click(sender As Object, e As EventArgs) Handles btnNext.Click
         prev1.StartPage = prev1.StartPage + 1
     End Sub
 
-    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles btnPrev.Click
+    Private Sub btnPrev_Click(sender As Object, e As EventArgs) Handles btnPrev.Click
         prev1.StartPage = Math.Max(prev1.StartPage - 1, 0)
     End Sub
 
-    Private Sub ToolStripButton2_Click_1(sender As Object, e As EventArgs) Handles btnExit.Click
+    Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub
 
