@@ -27,9 +27,7 @@ Public Class PlotSaveForm
     End Sub
     Private Function CaptureFormImage() As Bitmap
         Dim imgGraph As New System.Drawing.Bitmap(Me.Width, Me.Height, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
-        Dim g As Graphics = Graphics.FromImage(imgGraph)
         Me.DrawToBitmap(imgGraph, New Rectangle(0, 0, Me.Width, Me.Height))
-        g.Dispose()
         Return imgGraph
     End Function
     Private Sub Form_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing

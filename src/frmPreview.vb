@@ -103,7 +103,6 @@ Public Class frmPreview
     End Sub
 
     Private Sub dt1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim msgs As String = String.Empty
     End Sub
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
@@ -169,9 +168,8 @@ Public Class frmPreview
 
     Private Sub btnMakePDF_Click(sender As Object, e As EventArgs) Handles btnMakePDF.Click
         ' The report goes to the printer chosen, so a PDF printer makes the PDF.
-        Dim PDF As System.Drawing.Printing.PrintDocument = PrintDoc
         prnPrintDialog.UseEXDialog = True
-        prnPrintDialog.Document = PDF
+        prnPrintDialog.Document = PrintDoc
         If prnPrintDialog.ShowDialog() = DialogResult.OK Then btnPrint_Click(sender, e)
 
     End Sub

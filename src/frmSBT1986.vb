@@ -79,7 +79,7 @@ Public Class frmSBT1986
         grab_Graphics = Graphics.FromImage(grab_Bitmap)
         dest_Surface = grab_Graphics.GetHdc()
         source_Surface = GetWindowDC(lblScale.Handle)
-        BitBlt(dest_Surface, 0, 0, lblScale.Width, lblScale.Height, source_Surface, 0, 0, 13369376)
+        BitBlt(dest_Surface, 0, 0, lblScale.Width, lblScale.Height, source_Surface, 0, 0, CopyPixelOperation.SourceCopy)
         ReleaseDC(lblScale.Handle, source_Surface)
         grab_Graphics.ReleaseHdc(dest_Surface)
         grab_Graphics.Dispose()

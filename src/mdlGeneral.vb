@@ -129,7 +129,7 @@ Partial Public Module mdlGeneral
             If _LiqMethod = enLiquefactionMethods.Robertson_2010 Then
                 ' Example: Qtn * Kc = 100 makes the inner fraction about 1.1e-6, so CRR is close
                 ' to e^-2, about 0.135; Qtn * Kc = 0 gives e^10.5, about 36300.
-                CRR = Math.Exp(CDbl(1 / (93 * (Qtn * Kc) ^ 2 + 0.08) - 2))
+                CRR = Math.Exp(1 / (93 * (Qtn * Kc) ^ 2 + 0.08) - 2)
             Else
                 ' Example: Qtn = 20 gives 0.0714 + 0.1481 + 0.0008 - 0.005 = 0.215. At Qtn = 34
                 ' the first term divides by zero, and floating-point division yields Infinity
@@ -165,14 +165,14 @@ Partial Public Module mdlGeneral
 
                 ' Example: Ic = 2 and Qtn * Kc = 10 give exp(0.832 + 4.49 - 6.69) = exp(-1.368),
                 ' about 0.255.
-                dLDI_ZhangRobertson2004 = Math.Exp(0.832 + CDbl(2.245 * Ic - 0.669 * Qtn * Kc))
+                dLDI_ZhangRobertson2004 = Math.Exp(0.832 + (2.245 * Ic - 0.669 * Qtn * Kc))
 
                 If (dLDI_ZhangRobertson2004 < 0) Then dLDI_ZhangRobertson2004 = 0
                 ' Caps the exponent used by the next line at 50.
                 If (dLDI_ZhangRobertson2004 > 50) Then dLDI_ZhangRobertson2004 = 50
 
                 ' A CSR of zero makes the base zero, and zero raised to -1.4 is Infinity.
-                dLD_ZhangRobertson2004 = 0.02 * Math.Pow((CDbl(MaxCyclicShearStrain / 3) / 0.65) ^ -1.4, dLDI_ZhangRobertson2004)
+                dLD_ZhangRobertson2004 = 0.02 * Math.Pow((MaxCyclicShearStrain / 3 / 0.65) ^ -1.4, dLDI_ZhangRobertson2004)
                 ' This adds to whatever accLD_ZhangRobertson2004 this instance already holds, so
                 ' the running sum across depths carries over only if the previous value is copied
                 ' in before the call.
@@ -187,7 +187,7 @@ Partial Public Module mdlGeneral
                 ' or more, e.g. Qtn of 9 or more with FinesContent up to 30; otherwise the power
                 ' 0.5 returns NaN. FinesContent = 0 makes 30 / 0 infinite. Example: Qtn = 100,
                 ' FinesContent = 3 gives 100 * sqrt(0.0248 * 7 * 1), about 41.7.
-                Dr_Tatsuoka = 100 * (CDbl(2.48 / 100) * (Math.Pow(Qtn, 0.5) - 3) * Math.Log10(30 / _FinesContent)) ^ 0.5
+                Dr_Tatsuoka = 100 * (2.48 / 100 * (Math.Pow(Qtn, 0.5) - 3) * Math.Log10(30 / _FinesContent)) ^ 0.5
             Else
                 Sr_Upper = 0
                 Sr_Lower = Sr_Upper
