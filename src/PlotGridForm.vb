@@ -4,7 +4,7 @@ Imports System.Drawing.Drawing2D
 Imports C1.Win.C1Chart
 Public Class PlotGridForm
     <DllImport("gdi32.dll", CharSet:=CharSet.Auto, SetLastError:=True)> _
-    Private Shared Function BitBlt(ByVal p0 As IntPtr, ByVal p1 As Integer, ByVal p2 As Integer, ByVal p3 As Integer, ByVal p4 As Integer, ByVal p5 As IntPtr, ByVal p6 As Integer, ByVal p7 As Integer, ByVal p8 As Integer) As Boolean
+    Private Shared Function BitBlt(ByVal hdcDest As IntPtr, ByVal xDest As Integer, ByVal yDest As Integer, ByVal wDest As Integer, ByVal hDest As Integer, ByVal hdcSource As IntPtr, ByVal xSrc As Integer, ByVal ySrc As Integer, ByVal RasterOp As Integer) As Boolean
     End Function
     Public Declare Function GetWindowDC Lib "user32" Alias "GetWindowDC" (ByVal hwnd As IntPtr) As IntPtr
     Public SBTdata() As PointF
