@@ -26,13 +26,14 @@ Public Class frmPreview
             printFreeForm(ev)
             Return
         End If
-        Dim page As New Bitmap(ev.PageBounds.Width, ev.PageBounds.Height)
-        Using g As Graphics = Graphics.FromImage(page)
-            Dim pageArgs As New PrintPageEventArgs(g, ev.MarginBounds, ev.PageBounds, ev.PageSettings)
-            printFreeForm(pageArgs)
-            ev.HasMorePages = pageArgs.HasMorePages
+        Using page As New Bitmap(ev.PageBounds.Width, ev.PageBounds.Height)
+            Using g As Graphics = Graphics.FromImage(page)
+                Dim pageArgs As New PrintPageEventArgs(g, ev.MarginBounds, ev.PageBounds, ev.PageSettings)
+                printFreeForm(pageArgs)
+                ev.HasMorePages = pageArgs.HasMorePages
+            End Using
+            ev.Graphics.DrawImage(page, ev.PageBounds)
         End Using
-        ev.Graphics.DrawImage(page, ev.PageBounds)
     End Sub
 
     Private Sub frmPreview_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
