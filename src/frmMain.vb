@@ -38,6 +38,8 @@ Public Class frmMain
         If dataset.ImportFromFile() Then
             CurrentDataset = dataset
             objSoundData.Add(New clsCPTSoundData(dataset.DataTable))
+            ' The open overlay lists the soundings held when it loaded; the next one lists them anew.
+            OverlayWindow?.Close()
         Else
             MsgBox(strErrorMSG, MsgBoxStyle.Exclamation, "Error")
         End If
@@ -55,6 +57,7 @@ Public Class frmMain
             ' The file on disk is kept; the program drops its dataset and sounding.
             objSoundData.RemoveAll(Function(objSD) objSD.Table Is CurrentDataset.DataTable)
             CurrentDataset = New stCPT_Dataset
+            OverlayWindow?.Close()
         End If
     End Sub
 

@@ -42,6 +42,15 @@ Public Class ChartTests
         Dim onLinkClicked = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         onLinkClicked.Invoke(overlay.lnkAll, {New LinkLabelLinkClickedEventArgs(overlay.lnkAll.Links(0))})
         Assert.Equal(2, overlay.lstTestHoles.CheckedItems.Count)
+
+        ' Edit data's Delete > Yes > Save drops the second sounding; the overlay then lists and draws the one held.
+        Dim steps = Answer(Click("Edit Data", "Delete"), Click("Delete Rigaku Smart Lab data file", "Yes"), Click("Edit Data", "Save"))
+        main.mnuEditData.PerformClick()
+        Assert.Empty(steps)
+        main.mnuOverlay.PerformClick()
+        main.OverlayWindow.btnRefresh.PerformClick()
+        Assert.Equal({0}, main.OverlayWindow.lstTestHoles.Items.Cast(Of Integer)())
+        Assert.Single(main.OverlayWindow.FirstChart.ChartGroups(0).ChartData.SeriesList)
     End Sub
 
     <Fact>
